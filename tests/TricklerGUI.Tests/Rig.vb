@@ -1,0 +1,58 @@
+' Starts Form1 as the program does (its default instance, shown so that Form1Load runs) in a
+' fresh start folder, and reaches handlers that no control leads to.
+Imports System.Reflection
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+Friend Class Rig
+    Implements IDisposable
+
+    Public ReadOnly Folder As String = Path.Combine(Path.GetTempPath(), "trickler-" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly oldFolder As String = Directory.GetCurrentDirectory()
+    Public Form As Form1
+
+    ''' <summary>prepare runs in the empty start folder before the form starts.</summary>
+    Public Sub New(Optional prepare As Action(Of String) = Nothing)
+        Directory.CreateDirectory(Folder)
+        Directory.SetCurrentDirectory(Folder)
+        If prepare IsNot Nothing Then prepare(Folder)
+        Start()
+    End Sub
+
+    Private Sub Start()
+        Form = Global.TricklerGUI.My.MyProject.Forms.Form1
+        Form.Show()
+    End Sub
+
+    ''' <summary>Closes Form1 and starts the program again from the same start folder.</summary>
+    Public Sub Restart()
+        Form.Close()
+        Form.Dispose()
+        Directory.SetCurrentDirectory(Folder)
+        Start()
+    End Sub
+
+    Public Function InFolder(ParamArray parts As String()) As String
+        Return Path.Combine(Folder, Path.Combine(parts))
+    End Function
+
+    ''' <summary>Calls a protected On... method of a control, as Windows would on user input.</summary>
+    Public Shared Sub Raise(target As Object, method As String, e As EventArgs)
+        target.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(target, New Object() {e})
+    End Sub
+
+    Public Shared Sub Wheel(box As Control, delta As Integer)
+        Raise(box, "OnMouseWheel", New MouseEventArgs(MouseButtons.None, 0, 0, 0, delta))
+    End Sub
+
+    Public Sub CallPrivate(name As String)
+        GetType(Form1).GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(Form, Nothing)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If Not Form.IsDisposed Then Form.Close()
+        Form.Dispose()
+        Directory.SetCurrentDirectory(oldFolder)
+        Directory.Delete(Folder, True)
+    End Sub
+End Class
