@@ -395,8 +395,8 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub TText()
 
-        ' All 32 timing boxes must be numeric. Otherwise the method returns before touching
-        ' Transmitted.Text, the lamp or any timing field.
+        ' All 32 timing boxes must be numeric. Otherwise Transmitted.Text is emptied, so that the
+        ' callers send nothing, and the method returns before touching the lamp or any timing field.
         If IsNumeric(txtStart1.Text) And IsNumeric(txtStart2.Text) And IsNumeric(txtStart3.Text) And IsNumeric(txtStart4.Text) And IsNumeric(txtStart5.Text) And IsNumeric(txtStart6.Text) _
             And IsNumeric(txtStart7.Text) And IsNumeric(txtStart8.Text) And IsNumeric(txtStart9.Text) And IsNumeric(txtStart10.Text) _
             And IsNumeric(txtOeffzeit1.Text) And IsNumeric(txtOeffzeit2.Text) And IsNumeric(txtOeffzeit3.Text) And IsNumeric(txtOeffzeit4.Text) And IsNumeric(txtOeffzeit5.Text) And IsNumeric(txtOeffzeit6.Text) _
@@ -409,6 +409,7 @@ Partial Public Class Form1
             Nachrichten.ForeColor = Color.Black
             Nachrichten.Text = "Irgendwo keine Zahlen verwendet!!" & vbNewLine & _
             "Bitte überprüfen" & vbNewLine
+            Transmitted.Text = ""
             Exit Sub
         End If
         ' The lamp turns yellow only once the inputs have passed the numeric check.
