@@ -45,7 +45,7 @@ Namespace Microsoft.VisualBasic.PowerPacks
         Public Property Name As String
         Public Property Location As Point
         Public Property Size As Size
-        Public Property Parent As ShapeContainer
+        Friend Property Parent As ShapeContainer
 
         Public Property BackColor As Color
             Get

@@ -14,11 +14,9 @@ Friend Class Rig
     Public Form As Form1
     Public Board As SerialPort
 
-    ''' <summary>prepare runs in the empty start folder before the form starts.</summary>
-    Public Sub New(Optional prepare As Action(Of String) = Nothing)
+    Public Sub New()
         Directory.CreateDirectory(Folder)
         Directory.SetCurrentDirectory(Folder)
-        If prepare IsNot Nothing Then prepare(Folder)
         Start()
     End Sub
 
@@ -46,10 +44,6 @@ Friend Class Rig
 
     Public Shared Sub Wheel(box As Control, delta As Integer)
         Raise(box, "OnMouseWheel", New MouseEventArgs(MouseButtons.None, 0, 0, 0, delta))
-    End Sub
-
-    Public Sub CallPrivate(name As String)
-        GetType(Form1).GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(Form, Nothing)
     End Sub
 
     ''' <summary>
