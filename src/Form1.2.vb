@@ -165,6 +165,8 @@ Partial Public Class Form1
     End Sub
 
     Private Sub GroupBox9_MouseDoubleClick(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles GroupBox9.MouseDoubleClick
+        ' An open port cannot take a new name, so it is closed before the chosen port is opened.
+        ClosePort()
         ComPortOpen()
     End Sub
 
@@ -208,19 +210,17 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Runs on the serial port's worker thread. Invoke hands Display to the UI thread and waits, so
-    ''' empfangen is not overwritten while Display reads it. When several lines are buffered, only
-    ''' the last line read before the buffer empties is displayed. A line that is not a number makes
-    ''' CDbl throw.
+    ''' empfangen is not overwritten while Display reads it. Every buffered line is displayed in
+    ''' turn. A line that is not a number becomes 0, which Display ignores.
     ''' </summary>
     Private Sub Receiver(ByVal sender As Object, ByVal e As System.IO.Ports.SerialDataReceivedEventArgs) Handles COMPort.DataReceived
 
         While True
-            empfangen = CDbl(COMPort.ReadLine)
+            Dim zeile As String = COMPort.ReadLine
+            empfangen = If(IsNumeric(zeile), CDbl(zeile), 0)
+            Me.Invoke(New MethodInvoker(AddressOf Display))
             If COMPort.BytesToRead = 0 Then
-                Me.Invoke(New MethodInvoker(AddressOf Display))
-                If COMPort.BytesToRead = 0 Then
-                    Exit While
-                End If
+                Exit While
             End If
         End While
 
@@ -268,8 +268,8 @@ Partial Public Class Form1
         ' and the countdown starts at 5. loopflash grows by txtloopflash on every shot, so 10
         ' gives 10, 20, 30.
         If loopFoto = True And empfangen = 4 Then
-            loopflash = loopflash + CDbl(txtloopflash.Text)
-            loopwait = (CDbl(txtloopwait.Text) + 1) * 1000
+            loopflash = loopflash + Val(txtloopflash.Text)
+            loopwait = (Val(txtloopwait.Text) + 1) * 1000
             lblLoopdowntime.Text = loopwait / 1000 - 1
             loopdowntime = loopwait / 1000 - 1
             Timer2.Interval = 1000

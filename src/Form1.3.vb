@@ -220,6 +220,9 @@ Partial Public Class Form1
                 ' A missing file and an unconvertible line both end up here. Fields assigned
                 ' before the failing line keep their new values; the rest keep their old ones.
                 Nachrichten.Text = "Ein neues Setup erstellt." & vbNewLine
+            Finally
+                ' A line that fails to convert skips the Close above, so the file is closed here.
+                If fBuchstab IsNot Nothing Then fBuchstab.Close()
             End Try
         End If
         ' Runs on every path, including an empty name and a failed load.

@@ -4,6 +4,11 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
     Private Sub btnStartLoop_Click(sender As System.Object, e As System.EventArgs) Handles btnStartLoop.Click
+        ' A count that is no number stops the start here, before "H" is sent or anything is locked.
+        If Not IsNumeric(txtloopcount.Text) Then
+            Nachrichten.Text = "Irgendwo keine Zahlen verwendet!!" & vbNewLine
+            Exit Sub
+        End If
         ' "H" is written only when the port is already open. Nothing is reported if it is closed.
         If COMPort.IsOpen Then COMPort.Write("H")
         Nachrichten.ForeColor = Color.Black
@@ -25,21 +30,20 @@ Partial Public Class Form1
         CheckBox5.Enabled = False
         CheckBox6.Enabled = False
 
-        ' The text is converted implicitly, so a non-numeric count fails at this point, before any
-        ' shot is sent.
+        ' The text is converted implicitly; the count was checked to be a number above.
         loopcount = txtloopcount.Text
         ' The wait is never allowed below 5. The same clamp runs at loop start, before every shot,
-        ' on leaving the field and after each wheel turn. Comparing the text with 5 converts it to
-        ' a number, so a non-numeric entry throws here.
-        If txtloopwait.Text < 5 Then txtloopwait.Text = 5
+        ' on leaving the field and after each wheel turn. Val reads text that is no number as 0,
+        ' so an empty or non-numeric entry becomes 5.
+        If Val(txtloopwait.Text) < 5 Then txtloopwait.Text = 5
         ' Only valves 6 to 10 take part in the stepping. Their running values are reset from the
         ' start fields each time a series begins, so a new series does not carry on from where the
-        ' last one stopped.
-        SzeitPlus6 = txtStart6.Text
-        SzeitPlus7 = txtStart7.Text
-        SzeitPlus8 = txtStart8.Text
-        SzeitPlus9 = txtStart9.Text
-        SzeitPlus10 = txtStart10.Text
+        ' last one stopped. Val reads text that is no number as 0; TText then sends nothing.
+        SzeitPlus6 = Val(txtStart6.Text)
+        SzeitPlus7 = Val(txtStart7.Text)
+        SzeitPlus8 = Val(txtStart8.Text)
+        SzeitPlus9 = Val(txtStart9.Text)
+        SzeitPlus10 = Val(txtStart10.Text)
 
         ' The shot number begins at 1 here, and Timer1_Tick raises it before each further shot.
         loopnr = 1
@@ -67,6 +71,9 @@ Partial Public Class Form1
         Timer1.Enabled = False
         loopFoto = True
         btnAusloesen.Enabled = False
+        ' The wait is checked again before every shot, because the field can be edited while the
+        ' series runs, and TText sends nothing while it is no number.
+        If Val(txtloopwait.Text) < 5 Then txtloopwait.Text = 5
         TText()
         If COMPort.IsOpen Then
             Dim text As String = Transmitted.Text ' Zu sendenden Text in Variable schreiben
@@ -85,21 +92,17 @@ Partial Public Class Form1
         ' After every send, the step fields are added to SzeitPlus6 to SzeitPlus10, so the first
         ' shot uses the plain start values and each later shot is one step further on. For
         ' example, a start of 200 and a step of 10 give 210 after shot 1 and 220 after shot 2.
-        ' Valves 1 to 5 are never stepped.
-        SzeitPlus6 += txtSzeitPlus6.Text
-        SzeitPlus7 += txtSzeitPlus7.Text
-        SzeitPlus8 += txtSzeitPlus8.Text
-        SzeitPlus9 += txtSzeitPlus9.Text
-        SzeitPlus10 += txtSzeitPlus10.Text
+        ' Valves 1 to 5 are never stepped. A step that is no number reads as 0.
+        SzeitPlus6 += Val(txtSzeitPlus6.Text)
+        SzeitPlus7 += Val(txtSzeitPlus7.Text)
+        SzeitPlus8 += Val(txtSzeitPlus8.Text)
+        SzeitPlus9 += Val(txtSzeitPlus9.Text)
+        SzeitPlus10 += Val(txtSzeitPlus10.Text)
 
         Nachrichten.ForeColor = Color.Black
         Nachrichten.Text = ("FotoLoop" & vbCrLf)
         ' The status text is rebuilt for every shot, so only the current shot number is shown.
         Nachrichten.AppendText("Foto Nr. " & loopnr & vbCrLf)
-
-        ' The wait is checked again before every shot, because the field can be edited while the
-        ' series runs.
-        If txtloopwait.Text < 5 Then txtloopwait.Text = 5
 
     End Sub
 
@@ -721,7 +724,7 @@ Partial Public Class Form1
     End Sub
     Private Sub txtloopwait_Leave(sender As System.Object, e As System.EventArgs) Handles txtloopwait.Leave
         ' Leaving the field enforces the same minimum of 5 that loop start uses.
-        If txtloopwait.Text < 5 Then txtloopwait.Text = 5
+        If Val(txtloopwait.Text) < 5 Then txtloopwait.Text = 5
     End Sub
 
 
@@ -731,7 +734,7 @@ Partial Public Class Form1
         CountUpDown(e, Me.txtloopwait, larry, 1)
         Me.Text = larry
         ' The clamp runs after CountUpDown, so wheeling below 5 snaps back to 5.
-        If txtloopwait.Text < 5 Then txtloopwait.Text = 5
+        If Val(txtloopwait.Text) < 5 Then txtloopwait.Text = 5
     End Sub
 
     Private Sub txtSzeitPlus6_MouseWheel(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles txtSzeitPlus6.MouseWheel

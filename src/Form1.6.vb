@@ -196,12 +196,11 @@ Partial Public Class Form1
             End Try
         Else : Nachrichten.Text = "COM-Port geschlossen. Bitte öffnen" & vbCrLf & "und nochmal probieren." & vbCrLf
         End If
-        ' The Text is converted implicitly to Integer milliseconds, so "250" gives a 250 ms pulse.
-        ' Non-numeric or empty text throws InvalidCastException here, outside any Try, and no "Z"
-        ' is sent. -1 waits forever, and other negatives throw ArgumentOutOfRangeException. The
-        ' sleep runs on the UI thread, so the form does not respond during the pulse. It also runs
-        ' when the port was closed and nothing was opened.
-        Thread.Sleep(txtOeffzeit1.Text)
+        ' Val reads the Text as milliseconds, so "250" gives a 250 ms pulse. Non-numeric or empty
+        ' text reads as 0, so the "Z" follows at once. -1 waits forever, and other negatives throw
+        ' ArgumentOutOfRangeException. The sleep runs on the UI thread, so the form does not
+        ' respond during the pulse. It also runs when the port was closed and nothing was opened.
+        Thread.Sleep(Val(txtOeffzeit1.Text))
         ' The port is checked again after the wait, because it is not re-checked anywhere else in
         ' between.
         If COMPort.IsOpen = True Then
@@ -243,7 +242,7 @@ Partial Public Class Form1
         Else : Nachrichten.Text = "COM-Port geschlossen. Bitte öffnen" & vbCrLf & "und nochmal probieren." & vbCrLf
         End If
         ' The same conversion and wait rules as for txtOeffzeit1 apply to this text.
-        Thread.Sleep(txtOeffzeit2.Text)
+        Thread.Sleep(Val(txtOeffzeit2.Text))
         If COMPort.IsOpen = True Then
             Try
                 COMPort.Write("Z")
@@ -280,7 +279,7 @@ Partial Public Class Form1
             End Try
         Else : Nachrichten.Text = "COM-Port geschlossen. Bitte öffnen" & vbCrLf & "und nochmal probieren." & vbCrLf
         End If
-        Thread.Sleep(txtOeffzeit3.Text)
+        Thread.Sleep(Val(txtOeffzeit3.Text))
         If COMPort.IsOpen = True Then
             Try
                 COMPort.Write("Z")
@@ -317,7 +316,7 @@ Partial Public Class Form1
             End Try
         Else : Nachrichten.Text = "COM-Port geschlossen. Bitte öffnen" & vbCrLf & "und nochmal probieren." & vbCrLf
         End If
-        Thread.Sleep(txtOeffzeit4.Text)
+        Thread.Sleep(Val(txtOeffzeit4.Text))
         If COMPort.IsOpen = True Then
             Try
                 COMPort.Write("Z")
@@ -354,7 +353,7 @@ Partial Public Class Form1
             End Try
         Else : Nachrichten.Text = "COM-Port geschlossen. Bitte öffnen" & vbCrLf & "und nochmal probieren." & vbCrLf
         End If
-        Thread.Sleep(txtOeffzeit5.Text)
+        Thread.Sleep(Val(txtOeffzeit5.Text))
         If COMPort.IsOpen = True Then
             Try
                 COMPort.Write("Z")
@@ -391,7 +390,7 @@ Partial Public Class Form1
             End Try
         Else : Nachrichten.Text = "COM-Port geschlossen. Bitte öffnen" & vbCrLf & "und nochmal probieren." & vbCrLf
         End If
-        Thread.Sleep(txtOeffzeit6.Text)
+        Thread.Sleep(Val(txtOeffzeit6.Text))
         If COMPort.IsOpen = True Then
             Try
                 COMPort.Write("Z")
@@ -428,7 +427,7 @@ Partial Public Class Form1
             End Try
         Else : Nachrichten.Text = "COM-Port geschlossen. Bitte öffnen" & vbCrLf & "und nochmal probieren." & vbCrLf
         End If
-        Thread.Sleep(txtOeffzeit7.Text)
+        Thread.Sleep(Val(txtOeffzeit7.Text))
         If COMPort.IsOpen = True Then
             Try
                 COMPort.Write("Z")
@@ -466,7 +465,7 @@ Partial Public Class Form1
             End Try
         Else : Nachrichten.Text = "COM-Port geschlossen. Bitte öffnen" & vbCrLf & "und nochmal probieren." & vbCrLf
         End If
-        Thread.Sleep(txtOeffzeit8.Text)
+        Thread.Sleep(Val(txtOeffzeit8.Text))
         If COMPort.IsOpen = True Then
             Try
                 COMPort.Write("Z")
@@ -503,7 +502,7 @@ Partial Public Class Form1
             End Try
         Else : Nachrichten.Text = "COM-Port geschlossen. Bitte öffnen" & vbCrLf & "und nochmal probieren." & vbCrLf
         End If
-        Thread.Sleep(txtOeffzeit9.Text)
+        Thread.Sleep(Val(txtOeffzeit9.Text))
         If COMPort.IsOpen = True Then
             Try
                 COMPort.Write("Z")
@@ -540,7 +539,7 @@ Partial Public Class Form1
             End Try
         Else : Nachrichten.Text = "COM-Port geschlossen. Bitte öffnen" & vbCrLf & "und nochmal probieren." & vbCrLf
         End If
-        Thread.Sleep(txtOeffzeit10.Text)
+        Thread.Sleep(Val(txtOeffzeit10.Text))
         If COMPort.IsOpen = True Then
             Try
                 COMPort.Write("Z")

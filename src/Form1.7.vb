@@ -23,9 +23,8 @@ Partial Public Class Form1
     End Sub
 
     Private Sub btnTextdatei_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTextdatei.Click
-        ' This relative path is resolved against the current working directory, one level up. The
-        ' result depends on where the program was started, not on where the executable lies.
-        If File.Exists("..\Log-Datei.txt") Then
+        ' logpfad lies in the program's folder, where Form2 reads the log.
+        If File.Exists(logpfad) Then
             ' Uses the default instance of Form2, so repeated clicks show the same window.
             Form2.Show()
         Else

@@ -102,6 +102,9 @@ Public Class BoardTests
             Rig.Raise(r.Form.txtOeffzeit3, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0))
             Assert.InRange(watch.ElapsedMilliseconds, 300, 5000)
             Assert.Equal("DZ", r.Heard())
+            r.Form.txtOeffzeit3.Text = ""
+            Rig.Raise(r.Form.txtOeffzeit3, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0))
+            Assert.Equal("DZ", r.Heard())
         End Using
     End Sub
 
@@ -110,6 +113,12 @@ Public Class BoardTests
         Using r As New Rig()
             r.OnBoard()
             Dim f As Form1 = r.Form
+            f.txtloopcount.Text = ""
+            f.txtloopwait.Text = ""
+            f.btnStartLoop.PerformClick()
+            Assert.StartsWith("Irgendwo keine Zahlen verwendet!!", f.Nachrichten.Text)
+            Assert.True(f.GroupBox9.Enabled)
+            Assert.Equal("", r.Heard())
             f.txtloopcount.Text = "2"
             f.txtloopflash.Text = "5"
             f.txtSzeitPlus6.Text = "10"
@@ -120,13 +129,17 @@ Public Class BoardTests
             Assert.False(f.CheckBox2.Enabled)
             Assert.False(f.GroupBox9.Enabled)
 
+            Assert.Equal("5", f.txtloopwait.Text)
+
             r.Reply("4")
             Assert.True(f.Timer1.Enabled)
-            Assert.Equal(11000, f.Timer1.Interval)
-            Assert.Equal("10", f.lblLoopdowntime.Text)
+            Assert.Equal(6000, f.Timer1.Interval)
+            Assert.Equal("5", f.lblLoopdowntime.Text)
             Rig.Raise(f.Timer2, "OnTick", EventArgs.Empty)
-            Assert.Equal("9", f.lblLoopdowntime.Text)
+            Assert.Equal("4", f.lblLoopdowntime.Text)
+            f.txtloopwait.Text = ""
             Rig.Raise(f.Timer1, "OnTick", EventArgs.Empty)
+            Assert.Equal("5", f.txtloopwait.Text)
             Assert.Equal("100;80;1;200;80;1;300;80;1;400;80;1;500;80;1;610;80;1;700;80;1;800;80;1;900;80;1;1003;80;1;605;5000;5000;60;1;16988;##", r.Heard())
             Assert.Contains("Foto Nr. 2", f.Nachrichten.Text)
 
@@ -144,6 +157,8 @@ Public Class BoardTests
         Using r As New Rig()
             r.OnBoard()
             Dim f As Form1 = r.Form
+            f.txtStart8.Text = ""
+            f.txtSzeitPlus7.Text = ""
             f.btnStartLoop.PerformClick()
             r.Reply("4")
             f.btnLoopStop.PerformClick()
@@ -172,6 +187,7 @@ Public Class BoardTests
             Assert.Equal(Color.Yellow, f.Send_lamp.BackColor)
             Assert.False(f.btnAusloesen.Enabled)
             r.Reply("7")
+            r.Reply("Hallo")
             Assert.Equal(Color.Yellow, f.Send_lamp.BackColor)
             Assert.False(f.btnAusloesen.Enabled)
             r.Reply("4")

@@ -30,6 +30,9 @@ Public Class EditTests
             f.txtloopwait.Text = "2"
             Rig.Raise(f.txtloopwait, "OnLeave", EventArgs.Empty)
             Assert.Equal("5", f.txtloopwait.Text)
+            f.txtloopwait.Text = ""
+            Rig.Raise(f.txtloopwait, "OnLeave", EventArgs.Empty)
+            Assert.Equal("5", f.txtloopwait.Text)
 
             f.txtStart4.Text = "abc"
             f.btnPlusZehn4.PerformClick()

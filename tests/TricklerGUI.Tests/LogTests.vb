@@ -49,10 +49,10 @@ Public Class LogTests
     Public Sub LogWindowShowsTheLogFileAndReloadsIt()
         Dim exeLog As String = Path.Combine(Global.TricklerGUI.My.MyProject.Application.Info.DirectoryPath, "Log-Datei.txt")
         Using r As New Rig()
+            File.WriteAllText(r.InFolder("Log-Datei.txt"), "")
             r.Form.btnTextdatei.PerformClick()
             Assert.Equal("Es gibt noch keine Log-Datei.", r.Form.Nachrichten.Text)
 
-            File.WriteAllText(r.InFolder("Log-Datei.txt"), "")
             File.WriteAllText(exeLog, "Bildnummer: 7" & vbLf)
             Dim log As Form2 = Global.TricklerGUI.My.MyProject.Forms.Form2
             Try
