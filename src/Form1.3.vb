@@ -216,10 +216,12 @@ Partial Public Class Form1
 
                 ' filestreams schließen
                 sReader.Close()
-            Catch ex As Exception
-                ' A missing file and an unconvertible line both end up here. Fields assigned
-                ' before the failing line keep their new values; the rest keep their old ones.
+            Catch ex As FileNotFoundException
                 Nachrichten.Text = "Ein neues Setup erstellt." & vbNewLine
+            Catch ex As Exception
+                ' An unconvertible line ends up here. Fields assigned before the failing line keep
+                ' their new values; the rest keep their old ones.
+                Nachrichten.Text = ComboBox1.Text & " nicht geladen!!!" & vbNewLine
             Finally
                 ' A line that fails to convert skips the Close above, so the file is closed here.
                 If fBuchstab IsNot Nothing Then fBuchstab.Close()

@@ -95,7 +95,7 @@ Public Class SetupTests
             File.WriteAllLines(r.InFolder("save", "Kaputt.txt"), Enumerable.Repeat("x", 67))
             r.Form.ComboBox1.Text = "Kaputt"
             r.Form.Button52.PerformClick()
-            Assert.StartsWith("Ein neues Setup erstellt.", r.Form.Nachrichten.Text)
+            Assert.StartsWith("Kaputt nicht geladen!!!", r.Form.Nachrichten.Text)
         End Using
     End Sub
 
