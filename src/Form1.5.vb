@@ -538,189 +538,190 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Every wheel handler follows this pattern. CountUpDown gets the event, the field and larry,
-    ''' and the form caption is then set to whatever larry holds after the call.
+    ''' Every wheel handler follows this pattern. CountUpDown gets the event, the field and
+    ''' neuerWert, and the form caption is then set to the field's new value that neuerWert holds
+    ''' after the call.
     ''' </summary>
     Private Sub TextBox1_MouseWheel(sender As System.Object, e As System.EventArgs) Handles txtStart1.MouseWheel
-        Dim larry As String = ""
+        Dim neuerWert As String = ""
 
-        CountUpDown(e, Me.txtStart1, larry, 1)
-        Me.Text = larry
+        CountUpDown(e, Me.txtStart1, neuerWert, 1)
+        Me.Text = neuerWert
     End Sub
 
     Private Sub TextBox2_MouseWheel(sender As System.Object, e As System.EventArgs) Handles txtStart2.MouseWheel
-        Dim larry As String = ""
+        Dim neuerWert As String = ""
 
-        CountUpDown(e, Me.txtStart2, larry, 1)
-        Me.Text = larry
+        CountUpDown(e, Me.txtStart2, neuerWert, 1)
+        Me.Text = neuerWert
     End Sub
 
     Private Sub TextBox3_MouseWheel(sender As System.Object, e As System.EventArgs) Handles txtStart3.MouseWheel
-        Dim larry As String = ""
+        Dim neuerWert As String = ""
 
-        CountUpDown(e, Me.txtStart3, larry, 1)
-        Me.Text = larry
+        CountUpDown(e, Me.txtStart3, neuerWert, 1)
+        Me.Text = neuerWert
     End Sub
     Private Sub TextBox4_MouseWheel(sender As System.Object, e As System.EventArgs) Handles txtStart4.MouseWheel
-        Dim larry As String = ""
+        Dim neuerWert As String = ""
 
-        CountUpDown(e, Me.txtStart4, larry, 1)
-        Me.Text = larry
+        CountUpDown(e, Me.txtStart4, neuerWert, 1)
+        Me.Text = neuerWert
     End Sub
 
     Private Sub TextBox5_MouseWheel(sender As System.Object, e As System.EventArgs) Handles txtStart5.MouseWheel
-        Dim larry As String = ""
+        Dim neuerWert As String = ""
 
-        CountUpDown(e, Me.txtStart5, larry, 1)
-        Me.Text = larry
+        CountUpDown(e, Me.txtStart5, neuerWert, 1)
+        Me.Text = neuerWert
     End Sub
 
     Private Sub TextBox6_MouseWheel(sender As System.Object, e As System.EventArgs) Handles txtStart6.MouseWheel
-        Dim larry As String = ""
+        Dim neuerWert As String = ""
 
-        CountUpDown(e, Me.txtStart6, larry, 1)
-        Me.Text = larry
+        CountUpDown(e, Me.txtStart6, neuerWert, 1)
+        Me.Text = neuerWert
     End Sub
 
     Private Sub TextBox7_MouseWheel(sender As System.Object, e As System.EventArgs) Handles txtStart7.MouseWheel
-        Dim larry As String = ""
+        Dim neuerWert As String = ""
 
-        CountUpDown(e, Me.txtStart7, larry, 1)
-        Me.Text = larry
+        CountUpDown(e, Me.txtStart7, neuerWert, 1)
+        Me.Text = neuerWert
     End Sub
 
     Private Sub TextBox8_MouseWheel(sender As System.Object, e As System.EventArgs) Handles txtStart8.MouseWheel
-        Dim larry As String = ""
+        Dim neuerWert As String = ""
 
-        CountUpDown(e, Me.txtStart8, larry, 1)
-        Me.Text = larry
+        CountUpDown(e, Me.txtStart8, neuerWert, 1)
+        Me.Text = neuerWert
     End Sub
 
     Private Sub TextBox9_MouseWheel(sender As System.Object, e As System.EventArgs) Handles txtStart9.MouseWheel
-        Dim larry As String = ""
+        Dim neuerWert As String = ""
 
-        CountUpDown(e, Me.txtStart9, larry, 1)
-        Me.Text = larry
+        CountUpDown(e, Me.txtStart9, neuerWert, 1)
+        Me.Text = neuerWert
     End Sub
 
     Private Sub TextBox10_MouseWheel(sender As System.Object, e As System.EventArgs) Handles txtStart10.MouseWheel
-        Dim larry As String = ""
+        Dim neuerWert As String = ""
 
-        CountUpDown(e, Me.txtStart10, larry, 1)
-        Me.Text = larry
+        CountUpDown(e, Me.txtStart10, neuerWert, 1)
+        Me.Text = neuerWert
     End Sub
 
     Private Sub TextBox11_MouseWheel(sender As System.Object, e As System.EventArgs) Handles txtOeffzeit1.MouseWheel
-        Dim larry As String = ""
+        Dim neuerWert As String = ""
 
-        CountUpDown(e, Me.txtOeffzeit1, larry, 1)
-        Me.Text = larry
+        CountUpDown(e, Me.txtOeffzeit1, neuerWert, 1)
+        Me.Text = neuerWert
 
     End Sub
 
     Private Sub TextBox12_MouseWheel(sender As System.Object, e As System.EventArgs) Handles txtOeffzeit2.MouseWheel
-        Dim larry As String = ""
+        Dim neuerWert As String = ""
 
-        CountUpDown(e, Me.txtOeffzeit2, larry, 1)
-        Me.Text = larry
+        CountUpDown(e, Me.txtOeffzeit2, neuerWert, 1)
+        Me.Text = neuerWert
     End Sub
 
     Private Sub TextBox13_MouseWheel(sender As System.Object, e As System.EventArgs) Handles txtOeffzeit3.MouseWheel
-        Dim larry As String = ""
+        Dim neuerWert As String = ""
 
-        CountUpDown(e, Me.txtOeffzeit3, larry, 1)
-        Me.Text = larry
+        CountUpDown(e, Me.txtOeffzeit3, neuerWert, 1)
+        Me.Text = neuerWert
     End Sub
 
     Private Sub TextBox14_MouseWheel(sender As System.Object, e As System.EventArgs) Handles txtOeffzeit4.MouseWheel
-        Dim larry As String = ""
+        Dim neuerWert As String = ""
 
-        CountUpDown(e, Me.txtOeffzeit4, larry, 1)
-        Me.Text = larry
+        CountUpDown(e, Me.txtOeffzeit4, neuerWert, 1)
+        Me.Text = neuerWert
     End Sub
 
     Private Sub TextBox15_MouseWheel(sender As System.Object, e As System.EventArgs) Handles txtOeffzeit5.MouseWheel
-        Dim larry As String = ""
+        Dim neuerWert As String = ""
 
-        CountUpDown(e, Me.txtOeffzeit5, larry, 1)
-        Me.Text = larry
+        CountUpDown(e, Me.txtOeffzeit5, neuerWert, 1)
+        Me.Text = neuerWert
     End Sub
 
     Private Sub TextBox16_MouseWheel(sender As System.Object, e As System.EventArgs) Handles txtOeffzeit6.MouseWheel
-        Dim larry As String = ""
+        Dim neuerWert As String = ""
 
-        CountUpDown(e, Me.txtOeffzeit6, larry, 1)
-        Me.Text = larry
+        CountUpDown(e, Me.txtOeffzeit6, neuerWert, 1)
+        Me.Text = neuerWert
     End Sub
 
     Private Sub TextBox17_MouseWheel(sender As System.Object, e As System.EventArgs) Handles txtOeffzeit7.MouseWheel
-        Dim larry As String = ""
+        Dim neuerWert As String = ""
 
-        CountUpDown(e, Me.txtOeffzeit7, larry, 1)
-        Me.Text = larry
+        CountUpDown(e, Me.txtOeffzeit7, neuerWert, 1)
+        Me.Text = neuerWert
     End Sub
 
     Private Sub TextBox18_MouseWheel(sender As System.Object, e As System.EventArgs) Handles txtOeffzeit8.MouseWheel
-        Dim larry As String = ""
+        Dim neuerWert As String = ""
 
-        CountUpDown(e, Me.txtOeffzeit8, larry, 1)
-        Me.Text = larry
+        CountUpDown(e, Me.txtOeffzeit8, neuerWert, 1)
+        Me.Text = neuerWert
     End Sub
 
     Private Sub TextBox19_MouseWheel(sender As System.Object, e As System.EventArgs) Handles txtOeffzeit9.MouseWheel
-        Dim larry As String = ""
+        Dim neuerWert As String = ""
 
-        CountUpDown(e, Me.txtOeffzeit9, larry, 1)
-        Me.Text = larry
+        CountUpDown(e, Me.txtOeffzeit9, neuerWert, 1)
+        Me.Text = neuerWert
     End Sub
 
     Private Sub TextBox20_MouseWheel(sender As System.Object, e As System.EventArgs) Handles txtOeffzeit10.MouseWheel
-        Dim larry As String = ""
+        Dim neuerWert As String = ""
 
-        CountUpDown(e, Me.txtOeffzeit10, larry, 1)
-        Me.Text = larry
+        CountUpDown(e, Me.txtOeffzeit10, neuerWert, 1)
+        Me.Text = neuerWert
     End Sub
 
     Private Sub TextBox22_MouseWheel(sender As System.Object, e As System.EventArgs) Handles txtBlitz1.MouseWheel
-        Dim larry As String = ""
+        Dim neuerWert As String = ""
 
-        CountUpDown(e, Me.txtBlitz1, larry, 1)
-        Me.Text = larry
+        CountUpDown(e, Me.txtBlitz1, neuerWert, 1)
+        Me.Text = neuerWert
     End Sub
 
     Private Sub txtBlitz2_MouseWheel(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles txtBlitz2.MouseWheel
-        Dim larry As String = ""
+        Dim neuerWert As String = ""
 
-        CountUpDown(e, Me.txtBlitz2, larry, 1)
-        Me.Text = larry
+        CountUpDown(e, Me.txtBlitz2, neuerWert, 1)
+        Me.Text = neuerWert
     End Sub
 
     Private Sub txtBlitz3_MouseWheel(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles txtBlitz3.MouseWheel
-        Dim larry As String = ""
+        Dim neuerWert As String = ""
 
-        CountUpDown(e, Me.txtBlitz3, larry, 1)
-        Me.Text = larry
+        CountUpDown(e, Me.txtBlitz3, neuerWert, 1)
+        Me.Text = neuerWert
     End Sub
 
     Private Sub TextBox23_MouseWheel(sender As System.Object, e As System.EventArgs) Handles txtFotolag.MouseWheel
-        Dim larry As String = ""
+        Dim neuerWert As String = ""
 
-        CountUpDown(e, Me.txtFotolag, larry, 1)
-        Me.Text = larry
+        CountUpDown(e, Me.txtFotolag, neuerWert, 1)
+        Me.Text = neuerWert
     End Sub
 
     Private Sub txtloopcount_MouseWheel(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles txtloopcount.MouseWheel
-        Dim larry As String = ""
+        Dim neuerWert As String = ""
 
-        CountUpDown(e, Me.txtloopcount, larry, 1)
-        Me.Text = larry
+        CountUpDown(e, Me.txtloopcount, neuerWert, 1)
+        Me.Text = neuerWert
     End Sub
 
     Private Sub txtloopflash_MouseWheel(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles txtloopflash.MouseWheel
-        Dim larry As String = ""
+        Dim neuerWert As String = ""
 
-        CountUpDown(e, Me.txtloopflash, larry, 1)
-        Me.Text = larry
+        CountUpDown(e, Me.txtloopflash, neuerWert, 1)
+        Me.Text = neuerWert
     End Sub
     Private Sub txtloopwait_Leave(sender As System.Object, e As System.EventArgs) Handles txtloopwait.Leave
         ' Leaving the field enforces the same minimum of 5 that loop start uses.
@@ -729,47 +730,47 @@ Partial Public Class Form1
 
 
     Private Sub txtloopwait_MouseWheel(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles txtloopwait.MouseWheel
-        Dim larry As String = ""
+        Dim neuerWert As String = ""
 
-        CountUpDown(e, Me.txtloopwait, larry, 1)
-        Me.Text = larry
+        CountUpDown(e, Me.txtloopwait, neuerWert, 1)
+        Me.Text = neuerWert
         ' The clamp runs after CountUpDown, so wheeling below 5 snaps back to 5.
         If Val(txtloopwait.Text) < 5 Then txtloopwait.Text = 5
     End Sub
 
     Private Sub txtSzeitPlus6_MouseWheel(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles txtSzeitPlus6.MouseWheel
-        Dim larry As String = ""
+        Dim neuerWert As String = ""
 
-        CountUpDown(e, Me.txtSzeitPlus6, larry, 1)
-        Me.Text = larry
+        CountUpDown(e, Me.txtSzeitPlus6, neuerWert, 1)
+        Me.Text = neuerWert
     End Sub
 
     Private Sub txtSzeitPlus7_MouseWheel(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles txtSzeitPlus7.MouseWheel
-        Dim larry As String = ""
+        Dim neuerWert As String = ""
 
-        CountUpDown(e, Me.txtSzeitPlus7, larry, 1)
-        Me.Text = larry
+        CountUpDown(e, Me.txtSzeitPlus7, neuerWert, 1)
+        Me.Text = neuerWert
     End Sub
 
 
     Private Sub txtSzeitPlus8_MouseWheel(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles txtSzeitPlus8.MouseWheel
-        Dim larry As String = ""
+        Dim neuerWert As String = ""
 
-        CountUpDown(e, Me.txtSzeitPlus8, larry, 1)
-        Me.Text = larry
+        CountUpDown(e, Me.txtSzeitPlus8, neuerWert, 1)
+        Me.Text = neuerWert
     End Sub
 
     Private Sub txtSzeitPlus9_MouseWheel(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles txtSzeitPlus9.MouseWheel
-        Dim larry As String = ""
+        Dim neuerWert As String = ""
 
-        CountUpDown(e, Me.txtSzeitPlus9, larry, 1)
-        Me.Text = larry
+        CountUpDown(e, Me.txtSzeitPlus9, neuerWert, 1)
+        Me.Text = neuerWert
     End Sub
 
     Private Sub txtSzeitPlus10_MouseWheel(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles txtSzeitPlus10.MouseWheel
-        Dim larry As String = ""
+        Dim neuerWert As String = ""
 
-        CountUpDown(e, Me.txtSzeitPlus10, larry, 1)
-        Me.Text = larry
+        CountUpDown(e, Me.txtSzeitPlus10, neuerWert, 1)
+        Me.Text = neuerWert
     End Sub
 End Class
