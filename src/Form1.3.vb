@@ -12,7 +12,7 @@ Partial Public Class Form1
     Private Sub Button52_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button52.Click
         ' ladebutton
         Dim fName As String
-        Dim fBuchstab As IO.FileStream
+        Dim Ladedatei As IO.FileStream
         Dim sReader As IO.StreamReader
 
         ' An empty name loads nothing, but farben() at the end still runs.
@@ -27,8 +27,8 @@ Partial Public Class Form1
             '********** lesen der textdatei  
             Try
                 ' eine instanz des filestreams öffnen
-                fBuchstab = New IO.FileStream(fName, FileMode.Open)
-                sReader = New IO.StreamReader(fBuchstab)
+                Ladedatei = New IO.FileStream(fName, FileMode.Open)
+                sReader = New IO.StreamReader(Ladedatei)
 
                 ' lesen des streams bis zum Ende
                 Do While sReader.Peek() <> -1
@@ -224,7 +224,7 @@ Partial Public Class Form1
                 Nachrichten.Text = ComboBox1.Text & " nicht geladen!!!" & vbNewLine
             Finally
                 ' A line that fails to convert skips the Close above, so the file is closed here.
-                If fBuchstab IsNot Nothing Then fBuchstab.Close()
+                If Ladedatei IsNot Nothing Then Ladedatei.Close()
             End Try
         End If
         ' Runs on every path, including an empty name and a failed load.
