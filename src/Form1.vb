@@ -40,7 +40,7 @@ Partial Public Class Form1
     ''' The log file always sits in the program's own folder. The path is fixed once, when the form
     ''' is created, so writing it needs write access to that folder.
     ''' </summary>
-    Dim logpfad = My.Application.Info.DirectoryPath.ToString & "\Log-Datei.txt"
+    Dim logpfad = My.Application.Info.DirectoryPath & "\Log-Datei.txt"
     Dim logdatei As Boolean ' Log-Datei soll geschrieben werden ja/nein
     ''' <summary>
     ''' Starts at 0 with each new form instance.

@@ -14,7 +14,7 @@ Public Class Form2
     Private Sub Form2_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         RichTextBox1.SelectAll()
         RichTextBox1.Clear()
-        Dim strFile1 As String = My.Application.Info.DirectoryPath.ToString & "\Log-Datei.txt"
+        Dim strFile1 As String = My.Application.Info.DirectoryPath & "\Log-Datei.txt"
         ' ReadAllText throws if the file is absent at this path.
         RichTextBox1.Text = My.Computer.FileSystem.ReadAllText(strFile1)
         ' Placing the caret at the end and scrolling shows the newest lines, which sit at the
@@ -27,7 +27,7 @@ Public Class Form2
     Private Sub btnAktualisieren_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAktualisieren.Click
         RichTextBox1.SelectAll()
         RichTextBox1.Clear()
-        Dim strFile1 As String = My.Application.Info.DirectoryPath.ToString & "\Log-Datei.txt"
+        Dim strFile1 As String = My.Application.Info.DirectoryPath & "\Log-Datei.txt"
         RichTextBox1.Text = My.Computer.FileSystem.ReadAllText(strFile1)
         RichTextBox1.SelectionStart = Len(RichTextBox1.Text)
         RichTextBox1.ScrollToCaret()
