@@ -176,19 +176,13 @@ Partial Public Class Form1
 
 
     Private Sub Button55_Click(sender As System.Object, e As System.EventArgs) Handles Button55.Click
-        Dim IsNumericResult As Boolean
-
-        IsNumericResult = IsNumeric(txtBlitz1.Text)
-        If IsNumericResult Then
+        If IsNumeric(txtBlitz1.Text) Then
             txtBlitz1.Text = txtBlitz1.Text - 10
         End If
     End Sub
 
     Private Sub Button54_Click(sender As System.Object, e As System.EventArgs) Handles Button54.Click
-        Dim IsNumericResult As Boolean
-
-        IsNumericResult = IsNumeric(txtBlitz1.Text)
-        If IsNumericResult Then
+        If IsNumeric(txtBlitz1.Text) Then
             txtBlitz1.Text = txtBlitz1.Text + 10
         End If
     End Sub
@@ -332,10 +326,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Button11_Click(sender As System.Object, e As System.EventArgs) Handles btnMinZehn1.Click
-        Dim IsNumericResult As Boolean
-
-        IsNumericResult = IsNumeric(txtStart1.Text)
-        If IsNumericResult Then
+        If IsNumeric(txtStart1.Text) Then
             txtStart1.Text = txtStart1.Text - 10
         End If
         ' Summe1 runs even when the text is not numeric. For the other valves, the Summe call sits
@@ -344,10 +335,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Button21_Click(sender As System.Object, e As System.EventArgs) Handles btnPlusZehn1.Click
-        Dim IsNumericResult As Boolean
-
-        IsNumericResult = IsNumeric(txtStart1.Text)
-        If IsNumericResult Then
+        If IsNumeric(txtStart1.Text) Then
             ' With one numeric operand, + adds numerically here rather than joining text. For
             ' example, "120" becomes "130".
             txtStart1.Text = txtStart1.Text + 10
@@ -356,11 +344,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Button12_Click(sender As System.Object, e As System.EventArgs) Handles btnMinZehn2.Click
-
-        Dim IsNumericResult As Boolean
-
-        IsNumericResult = IsNumeric(txtStart2.Text)
-        If IsNumericResult Then
+        If IsNumeric(txtStart2.Text) Then
             txtStart2.Text = txtStart2.Text - 10
             Summe2()
         End If
@@ -368,170 +352,119 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Button22_Click(sender As System.Object, e As System.EventArgs) Handles btnPlusZehn2.Click
-        Dim IsNumericResult As Boolean
-
-        IsNumericResult = IsNumeric(txtStart2.Text)
-        If IsNumericResult Then
+        If IsNumeric(txtStart2.Text) Then
             txtStart2.Text = txtStart2.Text + 10
             Summe2()
         End If
     End Sub
 
     Private Sub Button13_Click(sender As System.Object, e As System.EventArgs) Handles btnMinZehn3.Click
-        Dim IsNumericResult As Boolean
-
-        IsNumericResult = IsNumeric(txtStart3.Text)
-        If IsNumericResult Then
+        If IsNumeric(txtStart3.Text) Then
             txtStart3.Text = txtStart3.Text - 10
             Summe3()
         End If
     End Sub
 
     Private Sub Button23_Click(sender As System.Object, e As System.EventArgs) Handles btnPlusZehn3.Click
-        Dim IsNumericResult As Boolean
-
-        IsNumericResult = IsNumeric(txtStart3.Text)
-        If IsNumericResult Then
+        If IsNumeric(txtStart3.Text) Then
             txtStart3.Text = txtStart3.Text + 10
             Summe3()
         End If
     End Sub
 
     Private Sub Button14_Click(sender As System.Object, e As System.EventArgs) Handles btnMinZehn4.Click
-        Dim IsNumericResult As Boolean
-
-        IsNumericResult = IsNumeric(txtStart4.Text)
-        If IsNumericResult Then
+        If IsNumeric(txtStart4.Text) Then
             txtStart4.Text = txtStart4.Text - 10
             Summe4()
         End If
     End Sub
 
     Private Sub Button24_Click(sender As System.Object, e As System.EventArgs) Handles btnPlusZehn4.Click
-        Dim IsNumericResult As Boolean
-
-        IsNumericResult = IsNumeric(txtStart4.Text)
-        If IsNumericResult Then
+        If IsNumeric(txtStart4.Text) Then
             txtStart4.Text = txtStart4.Text + 10
             Summe4()
         End If
     End Sub
 
     Private Sub Button15_Click(sender As System.Object, e As System.EventArgs) Handles btnMinZehn5.Click
-        Dim IsNumericResult As Boolean
-
-        IsNumericResult = IsNumeric(txtStart5.Text)
-        If IsNumericResult Then
+        If IsNumeric(txtStart5.Text) Then
             txtStart5.Text = txtStart5.Text - 10
             Summe5()
         End If
     End Sub
 
     Private Sub Button25_Click(sender As System.Object, e As System.EventArgs) Handles btnPlusZehn5.Click
-        Dim IsNumericResult As Boolean
-
-        IsNumericResult = IsNumeric(txtStart5.Text)
-        If IsNumericResult Then
+        If IsNumeric(txtStart5.Text) Then
             txtStart5.Text = txtStart5.Text + 10
             Summe5()
         End If
     End Sub
 
     Private Sub Button16_Click(sender As System.Object, e As System.EventArgs) Handles btnMinZehn6.Click
-        Dim IsNumericResult As Boolean
-
-        IsNumericResult = IsNumeric(txtStart6.Text)
-        If IsNumericResult Then
+        If IsNumeric(txtStart6.Text) Then
             txtStart6.Text = txtStart6.Text - 10
             Summe6()
         End If
     End Sub
 
     Private Sub Button26_Click(sender As System.Object, e As System.EventArgs) Handles btnPlusZehn6.Click
-        Dim IsNumericResult As Boolean
-
-        IsNumericResult = IsNumeric(txtStart6.Text)
-        If IsNumericResult Then
+        If IsNumeric(txtStart6.Text) Then
             txtStart6.Text = txtStart6.Text + 10
             Summe6()
         End If
     End Sub
 
     Private Sub Button17_Click(sender As System.Object, e As System.EventArgs) Handles btnMinZehn7.Click
-        Dim IsNumericResult As Boolean
-
-        IsNumericResult = IsNumeric(txtStart7.Text)
-        If IsNumericResult Then
+        If IsNumeric(txtStart7.Text) Then
             txtStart7.Text = txtStart7.Text - 10
             Summe7()
         End If
     End Sub
 
     Private Sub Button27_Click(sender As System.Object, e As System.EventArgs) Handles btnPlusZehn7.Click
-        Dim IsNumericResult As Boolean
-
-        IsNumericResult = IsNumeric(txtStart7.Text)
-        If IsNumericResult Then
+        If IsNumeric(txtStart7.Text) Then
             txtStart7.Text = txtStart7.Text + 10
             Summe7()
         End If
     End Sub
 
     Private Sub Button18_Click(sender As System.Object, e As System.EventArgs) Handles btnMinZehn8.Click
-        Dim IsNumericResult As Boolean
-
-        IsNumericResult = IsNumeric(txtStart8.Text)
-        If IsNumericResult Then
+        If IsNumeric(txtStart8.Text) Then
             txtStart8.Text = txtStart8.Text - 10
             Summe8()
         End If
     End Sub
 
     Private Sub Button28_Click(sender As System.Object, e As System.EventArgs) Handles btnPlusZehn8.Click
-        Dim IsNumericResult As Boolean
-
-        IsNumericResult = IsNumeric(txtStart8.Text)
-        If IsNumericResult Then
+        If IsNumeric(txtStart8.Text) Then
             txtStart8.Text = txtStart8.Text + 10
             Summe8()
         End If
     End Sub
 
     Private Sub Button19_Click(sender As System.Object, e As System.EventArgs) Handles btnMinZehn9.Click
-        Dim IsNumericResult As Boolean
-
-        IsNumericResult = IsNumeric(txtStart9.Text)
-        If IsNumericResult Then
+        If IsNumeric(txtStart9.Text) Then
             txtStart9.Text = txtStart9.Text - 10
             Summe9()
         End If
     End Sub
 
     Private Sub Button29_Click(sender As System.Object, e As System.EventArgs) Handles btnPlusZehn9.Click
-        Dim IsNumericResult As Boolean
-
-        IsNumericResult = IsNumeric(txtStart9.Text)
-        If IsNumericResult Then
+        If IsNumeric(txtStart9.Text) Then
             txtStart9.Text = txtStart9.Text + 10
             Summe9()
         End If
     End Sub
 
     Private Sub Button20_Click(sender As System.Object, e As System.EventArgs) Handles btnMinZehn10.Click
-        Dim IsNumericResult As Boolean
-
-        IsNumericResult = IsNumeric(txtStart10.Text)
-        If IsNumericResult Then
+        If IsNumeric(txtStart10.Text) Then
             txtStart10.Text = txtStart10.Text - 10
             Summe10()
         End If
     End Sub
 
     Private Sub Button30_Click(sender As System.Object, e As System.EventArgs) Handles btnPlusZehn10.Click
-        Dim IsNumericResult As Boolean
-
-        IsNumericResult = IsNumeric(txtStart10.Text)
-        If IsNumericResult Then
+        If IsNumeric(txtStart10.Text) Then
             txtStart10.Text = txtStart10.Text + 10
             Summe10()
         End If
