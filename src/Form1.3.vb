@@ -552,9 +552,8 @@ Partial Public Class Form1
         TText()
         ' If the port is closed, the command is still built and shown in Transmitted but not sent.
         If COMPort.IsOpen Then
-            Dim sendung As String = Transmitted.Text
             Try
-                COMPort.Write(sendung)
+                COMPort.Write(Transmitted.Text)
 
             Catch ex As Exception
                 MsgBox(ex.Message & " Com-Port Problem")
@@ -577,9 +576,8 @@ Partial Public Class Form1
         sofortBild = True
         TText()
         If COMPort.IsOpen Then
-            Dim sendung As String = Transmitted.Text
             Try
-                COMPort.Write(sendung)
+                COMPort.Write(Transmitted.Text)
 
             Catch ex As Exception
                 MsgBox(ex.Message & " Com-Port Problem")

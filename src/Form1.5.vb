@@ -76,10 +76,9 @@ Partial Public Class Form1
         If Val(txtloopwait.Text) < 5 Then txtloopwait.Text = 5
         TText()
         If COMPort.IsOpen Then
-            Dim text As String = Transmitted.Text ' Zu sendenden Text in Variable schreiben
             Try
                 ' A failed write only raises a message box. The series is not stopped.
-                COMPort.Write(text)
+                COMPort.Write(Transmitted.Text)
             Catch ex As Exception
                 MsgBox(ex.Message & " Com-Port Problem")
             End Try
