@@ -191,7 +191,7 @@ Partial Public Class Form1
 
         With tb
             If e.Delta > 0 Then
-                i = Val(CDbl(.Text)) + Increments
+                i = CDbl(.Text) + Increments
                 .Text = i
                 ptValue = .Text
             ElseIf e.Delta < 0 Then
@@ -199,7 +199,7 @@ Partial Public Class Form1
                     .Text = 0
                     ptValue = .Text
                 Else
-                    i = Val(CDbl(.Text)) - Increments
+                    i = CDbl(.Text) - Increments
                     .Text = i
                     ptValue = .Text
                 End If
