@@ -366,7 +366,7 @@ Partial Public Class Form1
         Dim aFiles As String() = System.IO.Directory.GetFiles(fStrng)
         Dim sDatei As String
         Dim iLaenge As Integer
-        Dim Int As Integer
+        Dim i As Integer
         Dim strLength As Integer
         Dim KurzName As Integer
 
@@ -376,8 +376,8 @@ Partial Public Class Form1
         ' strLength covers the directory path plus one separator character.
         ComboBox1.Items.Clear()
 
-        For Int = 0 To aFiles.Count - 1
-            sDatei = aFiles(Int)
+        For i = 0 To aFiles.Count - 1
+            sDatei = aFiles(i)
             ' Strips the directory path and its separator, leaving the bare file name.
             sDatei = sDatei.Remove(0, strLength)
             ' Drops the last four characters, the ".txt" extension. Every file in the folder is
