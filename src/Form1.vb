@@ -13,7 +13,7 @@ Partial Public Class Form1
     ''' </summary>
     Dim öZeit1, öZeit2, öZeit3, öZeit4, öZeit5, öZeit6, öZeit7, öZeit8, öZeit9, öZeit10 As Integer 'Variablen für snychronisierte Öffnungszeit
     Dim bemerk1, bemerk2, bemerk3, bemerk4, bemerk5, bemerk6, bemerk7, bemerk8, bemerk9, bemerk10 As String 'Variablen für Bemerkungen
-    Dim vent1, vent2, vent3, vent4, vent5, vent6, vent7, vent8, vent9, vent10 As Integer 'vool answer variables
+    Dim vent1, vent2, vent3, vent4, vent5, vent6, vent7, vent8, vent9, vent10 As Integer 'Variablen für Ventilnummern
     ''' <summary>
     ''' There are only five of these, for valves 6 to 10. They match txtSzeitPlus6 to
     ''' txtSzeitPlus10; valves 1 to 5 have no such field.
